@@ -1,6 +1,6 @@
 Partial Public Class Vue1
 
-    Inherits drarinix.st.cmv.appli.BaseVue
+    Inherits drarinix.st.cmv.appli.BaseVueAppli
 
     Public Sub New()
         MyBase.New()
