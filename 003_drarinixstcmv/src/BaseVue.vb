@@ -51,13 +51,13 @@ Public Class BaseVue
             threadVue = New System.Threading.Thread(AddressOf Me.run)
             threadVue.Start()
         Else
-            Show()
+            Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Show))
         End If
 
     End Sub
 
     Public Overridable Sub cache() Implements IVue.cache
-        Hide()
+        Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Hide))
     End Sub
 
     ''' <summary>
