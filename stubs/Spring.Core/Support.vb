@@ -1,7 +1,7 @@
 ' Stand-in for Spring.NET's Spring.Core (not served by the NuGet registry here): the section
 ' handlers of spring/context and spring/objects, and a context that builds the objects that the
-' configuration describes (type, constructor-arg value, property value|ref, dictionary of entries),
-' one instance per id. Only what the launcher's App.config uses.
+' configuration describes (type, constructor-arg value, property value|ref, dictionary of entries
+' value-ref), one instance per id. Only what the launcher's App.config uses.
 
 Namespace Context.Support
 
@@ -21,11 +21,7 @@ Namespace Context.Support
         Public Function Create(ByVal parent As Object, ByVal configContext As Object, ByVal section As XmlNode) As Object Implements IConfigurationSectionHandler.Create
             Dim context As New XmlApplicationContext()
             For Each resource As XmlElement In XmlApplicationContext.Children(section, "resource")
-                Dim uri As String = resource.GetAttribute("uri")
-                If Not uri.StartsWith("config://") Then
-                    Throw New ConfigurationErrorsException("Unsupported resource uri: " & uri, resource)
-                End If
-                context.Add(CType(ConfigurationManager.GetSection(uri.Substring("config://".Length)), XmlElement))
+                context.Add(CType(ConfigurationManager.GetSection(resource.GetAttribute("uri").Replace("config://", "")), XmlElement))
             Next
             Return context
         End Function
@@ -75,11 +71,7 @@ Namespace Context.Support
             If [property].HasAttribute("value") Then Return Convert([property].GetAttribute("value"), type)
             Dim dictionary As New Hashtable()
             For Each entry As XmlElement In Children(Children([property], "dictionary")(0), "entry")
-                If entry.HasAttribute("value-ref") Then
-                    dictionary(entry.GetAttribute("key")) = GetObject(entry.GetAttribute("value-ref"))
-                Else
-                    dictionary(entry.GetAttribute("key")) = entry.GetAttribute("value")
-                End If
+                dictionary(entry.GetAttribute("key")) = GetObject(entry.GetAttribute("value-ref"))
             Next
             Return dictionary
         End Function
