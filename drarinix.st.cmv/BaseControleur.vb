@@ -48,8 +48,8 @@ Public Class BaseControleur : Implements IControleur
         Dim actionName As String
         actionName = firstActionName
 
-        Dim actionCourante As IVue
         Dim vueCourante As IVue
+        Dim vuePrécédente As IVue
 
 
         Dim infosAction As InfosAction
@@ -74,38 +74,38 @@ Public Class BaseControleur : Implements IControleur
                     If infosAction.états(état) Is Nothing Then
                         Throw New Exception(String.Format("L'état [{0}] de l'action [{1}] n'a pas été configuré...", état, actionName))
                     Else
-                        actionCourante = CType(infosAction.états(état), IVue)
+                        vueCourante = CType(infosAction.états(état), IVue)
                     End If
 
                 Else
                     état = ""
-                    actionCourante = infosAction.vue
+                    vueCourante = infosAction.vue
                 End If
 
                 ' The previous view is hidden only when a different view comes next. A reused view
                 ' stays on screen.
-                If Not (actionCourante Is vueCourante) AndAlso Not vueCourante Is Nothing Then
-                    vueCourante.cache()
+                If Not (vueCourante Is vuePrécédente) AndAlso Not vuePrécédente Is Nothing Then
+                    vuePrécédente.cache()
                 End If
 
-                initVue(actionName, état, actionCourante.nom)
+                initVue(actionName, état, vueCourante.nom)
                 ' Reset comes before affiche so that a leftover signal cannot release WaitOne
                 ' before the user chooses.
                 synchro.Reset()
-                actionCourante.affiche()
+                vueCourante.affiche()
 
                 ' This blocks until the view calls exécute. The view's action then names the next
                 ' step.
                 synchro.WaitOne()
-                actionName = actionCourante.action
-                vueCourante = actionCourante
+                actionName = vueCourante.action
+                vuePrécédente = vueCourante
 
 
             End If
         End While
 
-        If Not actionCourante Is Nothing Then
-            actionCourante.cache()
+        If Not vueCourante Is Nothing Then
+            vueCourante.cache()
         End If
 
         End Sub
