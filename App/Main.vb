@@ -1,6 +1,5 @@
 Imports System.Configuration
 Imports Spring.Context
-Imports Spring.Objects.Factory
 Imports drarinix.st.cmv
 
 ''' Lanceur.
@@ -15,7 +14,7 @@ Friend Module Main
         Console.WriteLine("Application en cours d'initialisation. Patientez...")
         Try
             appCtx = ConfigurationSettings.GetConfig("spring/context")
-            c = CType(appCtx, IObjectFactory).GetObject("controleur")
+            c = appCtx.GetObject("controleur")
         Catch ex As Exception
             abort("Erreur lors de l'initialisation du contrôleur M2VC-win", ex, 1)
         End Try
