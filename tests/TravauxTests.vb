@@ -1,6 +1,5 @@
 Imports drarinix.st.cmv.appli
 Imports Spring.Context
-Imports Spring.Objects.Factory
 
 ''' <summary>
 ''' The jobs of the program as App.config joins them (run under Xvfb): the controller runs on its
@@ -8,7 +7,7 @@ Imports Spring.Objects.Factory
 ''' </summary>
 Public Class TravauxTests
 
-    Private ReadOnly contexte As IObjectFactory = CType(ConfigurationSettings.GetConfig("spring/context"), IApplicationContext)
+    Private ReadOnly contexte As IApplicationContext = ConfigurationSettings.GetConfig("spring/context")
     Private ReadOnly controleur As IControleur = CType(contexte.GetObject("controleur"), IControleur)
     Private ReadOnly session As Session = CType(contexte.GetObject("session"), Session)
     Private ReadOnly saisir As VueSaisir = CType(contexte.GetObject("vueSaisir"), VueSaisir)
